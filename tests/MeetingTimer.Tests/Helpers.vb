@@ -1,0 +1,100 @@
+Imports System.Reflection
+
+' The tests share the working folder and Form1's default instance, so they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Friend Module Helpers
+    ''' <summary>
+    ''' Shows Form1's default instance, as My.Application does, from a clean working folder of its
+    ''' own; conf, when given, is written to mtdata/MeetingTimer.conf first.
+    ''' </summary>
+    Friend Function OpenMain(Optional conf As String = Nothing) As Form1
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "mt-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        If conf IsNot Nothing Then
+            Directory.CreateDirectory(Path.Combine(folder, "mtdata"))
+            File.WriteAllText(Path.Combine(folder, "mtdata", "MeetingTimer.conf"), conf)
+        End If
+        Directory.SetCurrentDirectory(folder)
+        Global.MeetingTimer.My.MyProject.Forms.Form1 = Nothing
+        Dim main As Form1 = Global.MeetingTimer.My.MyProject.Forms.Form1
+        main.Show()
+        Return main
+    End Function
+
+    ''' <summary>Opens the settings dialog on the main window, as SETTING does, but modeless.</summary>
+    Friend Function OpenSettings(main As Form1) As Form2
+        Dim settings As New Form2 With {.Opener = main}
+        settings.Show()
+        Return settings
+    End Function
+
+    ''' <summary>
+    ''' Runs the action and returns each message box it showed as "caption|text", closing it; a
+    ''' modal dialog of the program's own is handed to onDialog.
+    ''' </summary>
+    Friend Function Messages(action As Action, Optional onDialog As Action(Of Form) = Nothing) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim handled As New List(Of Form)
+        Using closer As New Timer With {.Interval = 50}
+            AddHandler closer.Tick,
+                Sub()
+                    For Each shown As Form In Application.OpenForms.Cast(Of Form).ToList()
+                        If shown.GetType().Name = "MessageBoxForm" Then
+                            Dim text As FieldInfo = shown.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                            seen.Add(shown.Text & "|" & CStr(text.GetValue(shown)))
+                            shown.Close()
+                        ElseIf shown.Modal AndAlso onDialog IsNot Nothing AndAlso Not handled.Contains(shown) Then
+                            handled.Add(shown)
+                            onDialog(shown)
+                        End If
+                    Next
+                End Sub
+            closer.Start()
+            action()
+        End Using
+        Return seen
+    End Function
+
+    ''' <summary>The message box that ShowMessage makes of a message, as Messages returns it.</summary>
+    Friend Function Box(caption As String, message As String) As String
+        Return caption & "|" & message.Split(":"c)(1)
+    End Function
+
+    ''' <summary>Pumps the message loop until the condition holds or five seconds pass.</summary>
+    Friend Function WaitFor(condition As Func(Of Boolean)) As Boolean
+        Dim deadline As Date = Now.AddSeconds(5)
+        Do Until condition() OrElse Now > deadline
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Return condition()
+    End Function
+
+    ''' <summary>Sets the scheduled times from the clock: a start at this minute and an end later today.</summary>
+    Friend Sub Schedule(main As Form1, start As Date, finish As Date)
+        main.cmbHourStart.Text = start.ToString("HH")
+        main.cmbMinStart.Text = start.ToString("mm")
+        main.cmbHourEnd.Text = finish.ToString("HH")
+        main.cmbMinEnd.Text = finish.ToString("mm")
+    End Sub
+
+    ''' <summary>This minute, to the minute.</summary>
+    Friend Function ThisMinute() As Date
+        Return Now.Date.AddHours(Now.Hour).AddMinutes(Now.Minute)
+    End Function
+
+    ''' <summary>An hour from this minute, or 23:59 where that would pass midnight.</summary>
+    Friend Function LaterToday() As Date
+        Dim hourOn As Date = ThisMinute().AddHours(1)
+        Return If(hourOn.Date = Now.Date, hourOn, Now.Date.AddHours(23).AddMinutes(59))
+    End Function
+
+    ''' <summary>Enters the attendee counts, one per position.</summary>
+    Friend Sub Attend(main As Form1, ParamArray counts() As String)
+        Dim boxes() As TextBox = {main.txtNum_0, main.txtNum_1, main.txtNum_2, main.txtNum_3, main.txtNum_4}
+        For i As Integer = 0 To 4
+            boxes(i).Text = counts(i)
+        Next
+    End Sub
+End Module
