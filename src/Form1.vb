@@ -11,6 +11,7 @@ Public Class Form1
             SetNumberBoxToArray()
             DisplayInit()
             MeetingTimer.Interval = 1000
+            MeetingTimer.Enabled = True
         Catch ex As Exception
             ' If loading fails, every input and the Stop button are disabled, leaving only the
             ' error message.
@@ -176,8 +177,12 @@ Public Class Form1
                 Dim time As TimeSpan = scheduledEndTime - nowTime
                 Dim h As Integer = time.Hours
                 ' Leftover seconds round the minute up: 1h 4m 1s left shows 1時間5分, while 1h 4m 0s
-                ' stays 1時間4分.
+                ' stays 1時間4分. A minute rounded up to 60 carries into the hour.
                 Dim m As Integer = time.Minutes + Math.Floor((time.Seconds + 59) / 60)
+                If m = 60 Then
+                    m = 0
+                    h = h + 1
+                End If
                 Dim msg As String = "IB013:終了予定時刻まで {0}時間{1}分です。".Replace("{0}", h).Replace("{1}", m)
                 Call ShowStatus(msg, txtStatus)
             End If

@@ -16,7 +16,6 @@ Friend Module Helpers
             File.WriteAllText(Path.Combine(folder, "mtdata", "MeetingTimer.conf"), conf)
         End If
         Directory.SetCurrentDirectory(folder)
-        Global.MeetingTimer.My.MyProject.Forms.Form1 = Nothing
         Dim main As Form1 = Global.MeetingTimer.My.MyProject.Forms.Form1
         main.Show()
         Return main
@@ -31,11 +30,10 @@ Friend Module Helpers
 
     ''' <summary>
     ''' Runs the action and returns each message box it showed as "caption|text", closing it; a
-    ''' modal dialog of the program's own is handed to onDialog.
+    ''' modal dialog of the program's own is handed to onDialog until it closes.
     ''' </summary>
     Friend Function Messages(action As Action, Optional onDialog As Action(Of Form) = Nothing) As List(Of String)
         Dim seen As New List(Of String)
-        Dim handled As New List(Of Form)
         Using closer As New Timer With {.Interval = 50}
             AddHandler closer.Tick,
                 Sub()
@@ -44,8 +42,7 @@ Friend Module Helpers
                             Dim text As FieldInfo = shown.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                             seen.Add(shown.Text & "|" & CStr(text.GetValue(shown)))
                             shown.Close()
-                        ElseIf shown.Modal AndAlso onDialog IsNot Nothing AndAlso Not handled.Contains(shown) Then
-                            handled.Add(shown)
+                        ElseIf shown.Modal AndAlso onDialog IsNot Nothing Then
                             onDialog(shown)
                         End If
                     Next
@@ -56,9 +53,19 @@ Friend Module Helpers
         Return seen
     End Function
 
+    ''' <summary>The text that a message shows, without its ID.</summary>
+    Friend Function Shown(message As String) As String
+        Return message.Split(":"c)(1)
+    End Function
+
     ''' <summary>The message box that ShowMessage makes of a message, as Messages returns it.</summary>
     Friend Function Box(caption As String, message As String) As String
-        Return caption & "|" & message.Split(":"c)(1)
+        Return caption & "|" & Shown(message)
+    End Function
+
+    ''' <summary>The cost that the main window shows, as a number.</summary>
+    Friend Function Cost(main As Form1) As Integer
+        Return CInt(main.txtCost.Text.Replace(",", ""))
     End Function
 
     ''' <summary>Pumps the message loop until the condition holds or five seconds pass.</summary>
@@ -98,3 +105,14 @@ Friend Module Helpers
         Next
     End Sub
 End Module
+
+''' <summary>Closes every window that a test left open, so that the next starts from none.</summary>
+Public MustInherit Class WindowTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
+            open.Dispose()
+        Next
+    End Sub
+End Class
