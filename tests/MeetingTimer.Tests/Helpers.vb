@@ -78,7 +78,7 @@ Friend Module Helpers
         Return condition()
     End Function
 
-    ''' <summary>Sets the scheduled times from the clock: a start at this minute and an end later today.</summary>
+    ''' <summary>Enters the scheduled start and end in the time lists.</summary>
     Friend Sub Schedule(main As Form1, start As Date, finish As Date)
         main.cmbHourStart.Text = start.ToString("HH")
         main.cmbMinStart.Text = start.ToString("mm")
@@ -88,13 +88,14 @@ Friend Module Helpers
 
     ''' <summary>This minute, to the minute.</summary>
     Friend Function ThisMinute() As Date
-        Return Now.Date.AddHours(Now.Hour).AddMinutes(Now.Minute)
+        Dim clock As Date = Now
+        Return New Date(clock.Year, clock.Month, clock.Day, clock.Hour, clock.Minute, 0)
     End Function
 
     ''' <summary>An hour from this minute, or 23:59 where that would pass midnight.</summary>
     Friend Function LaterToday() As Date
-        Dim hourOn As Date = ThisMinute().AddHours(1)
-        Return If(hourOn.Date = Now.Date, hourOn, Now.Date.AddHours(23).AddMinutes(59))
+        Dim minute As Date = ThisMinute()
+        Return If(minute.AddHours(1).Date = minute.Date, minute.AddHours(1), minute.Date.AddHours(23).AddMinutes(59))
     End Function
 
     ''' <summary>Enters the attendee counts, one per position.</summary>

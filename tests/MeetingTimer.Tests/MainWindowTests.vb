@@ -1,6 +1,7 @@
 Public Class MainWindowTests
     Inherits WindowTests
 
+    ' With one attendee at the first and the last position, these rates cost 1000 + 2 a second.
     Private Const SavedRates As String = "3600000,3600,3600,3600,7200" & vbCrLf & vbCrLf
 
     ''' <summary>
