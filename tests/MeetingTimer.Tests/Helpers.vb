@@ -37,13 +37,13 @@ Friend Module Helpers
         Using closer As New Timer With {.Interval = 50}
             AddHandler closer.Tick,
                 Sub()
-                    For Each shown As Form In Application.OpenForms.Cast(Of Form).ToList()
-                        If shown.GetType().Name = "MessageBoxForm" Then
-                            Dim text As FieldInfo = shown.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                            seen.Add(shown.Text & "|" & CStr(text.GetValue(shown)))
-                            shown.Close()
-                        ElseIf shown.Modal AndAlso onDialog IsNot Nothing Then
-                            onDialog(shown)
+                    For Each window As Form In Application.OpenForms.Cast(Of Form).ToList()
+                        If window.GetType().Name = "MessageBoxForm" Then
+                            Dim text As FieldInfo = window.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                            seen.Add(window.Text & "|" & CStr(text.GetValue(window)))
+                            window.Close()
+                        ElseIf window.Modal AndAlso onDialog IsNot Nothing Then
+                            onDialog(window)
                         End If
                     Next
                 End Sub

@@ -11,15 +11,15 @@ Public Class SettingsTests
     <Fact>
     Public Sub SettingShowsTheMainWindowsRates()
         Dim main As Form1 = OpenMain(Rates)
-        Dim shown As String() = Nothing
+        Dim boxTexts As String() = Nothing
 
         Messages(AddressOf main.btnSet.PerformClick,
                  Sub(dialog)
-                     shown = RateBoxes(DirectCast(dialog, Form2)).Select(Function(box) box.Text).ToArray()
+                     boxTexts = RateBoxes(DirectCast(dialog, Form2)).Select(Function(box) box.Text).ToArray()
                      dialog.Close()
                  End Sub)
 
-        Assert.Equal({"5000", "4000", "3000", "2000", "1000"}, shown)
+        Assert.Equal({"5000", "4000", "3000", "2000", "1000"}, boxTexts)
     End Sub
 
     <Fact>
