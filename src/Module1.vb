@@ -95,7 +95,7 @@ Module Module1
         ' stay.
         status.Text = msgInfo(IDX_MSGTEXT)
         If fcolor = FCOLOR_BLACK Then
-            status.ForeColor = Color.Red
+            status.ForeColor = Color.Black
             status.BackColor = Color.White
             '赤
         ElseIf fcolor = FCOLOR_RED Then
