@@ -17,7 +17,7 @@ Public Class Form1
             ' error message.
             SetDisableAll()
             Call WriteLog(ex)
-            Call ShowMessage("ER001:予期せぬエラーが発生しました。", "未定義エラー")
+            Call ShowMessage(ER001, "未定義エラー")
         End Try
     End Sub
 
@@ -26,38 +26,38 @@ Public Class Form1
             Dim retcd As Integer = InputCheck()
             If retcd < 0 Then
                 If retcd = -5 Then
-                    Call ShowMessage("WR006:終了時刻が現在時刻より前です。", "設定エラー")
+                    Call ShowMessage(WR006, "設定エラー")
                     Exit Sub
                 End If
                 If retcd = -4 Then
-                    Call ShowMessage("WR005:終了時刻が開始時刻より前です。", "設定エラー")
+                    Call ShowMessage(WR005, "設定エラー")
                     Exit Sub
                 End If
                 If retcd = -3 Then
-                    Call ShowMessage("WR003:予定時刻を設定してください。", "設定エラー")
+                    Call ShowMessage(WR003, "設定エラー")
                     Exit Sub
                 End If
                 If retcd = -1 Then
-                    Call ShowMessage("WR007:賃率を設定してください。", "設定エラー")
+                    Call ShowMessage(WR007, "設定エラー")
                     Exit Sub
                 End If
                 If retcd = -2 Then
-                    Call ShowMessage("WR008:出席者数を入力してください。", "設定エラー")
+                    Call ShowMessage(WR008, "設定エラー")
                     Exit Sub
                 End If
                 Exit Sub
             End If
-            Call ShowStatus("CK000:", txtStatus)
+            Call ShowStatus(CK000, txtStatus)
             Call SetDisable()
             ' Only the start of the current segment is reset. Cost from earlier segments is kept.
             data.StartTime = Now()
             startFlg = True
             MeetingTimer.Enabled = True
         Catch ex1 As FormatException
-            Call ShowMessage("WR015:入力文字列の形式が正しくありません。", "設定エラー")
+            Call ShowMessage(WR015, "設定エラー")
         Catch ex2 As Exception
             Call WriteLog(ex2)
-            Call ShowMessage("ER001:予期せぬエラーが発生しました。", "未定義エラー")
+            Call ShowMessage(ER001, "未定義エラー")
         End Try
     End Sub
 
@@ -72,7 +72,7 @@ Public Class Form1
         data.Cost = 0
         txtCost.Text = 0
         txtCost.ForeColor = Color.White
-        Call ShowStatus("CK000:", txtStatus)
+        Call ShowStatus(CK000, txtStatus)
     End Sub
 
     Private Sub btnStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
@@ -92,10 +92,10 @@ Public Class Form1
             startFlg = False
             MeetingTimer.Enabled = False
             Call SetEnable()
-            Call ShowStatus("CK000:", txtStatus)
+            Call ShowStatus(CK000, txtStatus)
         Catch ex As Exception
             Call WriteLog(ex)
-            Call ShowMessage("ER001:予期せぬエラーが発生しました。", "未定義エラー")
+            Call ShowMessage(ER001, "未定義エラー")
         End Try
     End Sub
 
@@ -108,7 +108,7 @@ Public Class Form1
                 Dim retcd As Integer = InputCheck()
                 If retcd < 0 Then
                     If retcd = -4 Then
-                        Call ShowStatus("WR004:予定時刻の設定に誤りがあります。", txtStatus)
+                        Call ShowStatus(WR004, txtStatus)
                         Exit Sub
                     End If
                 End If
@@ -118,7 +118,7 @@ Public Class Form1
                 If scheduledStartTime <= nowTime And retcd > 0 Then
                     startFlg = True
                     data.StartTime = nowTime
-                    Call ShowStatus("IB009:予定時刻になったため開始しました。", txtStatus)
+                    Call ShowStatus(IB009, txtStatus)
                 Else
                     Exit Sub
                 End If
@@ -133,14 +133,14 @@ Public Class Form1
             startFlg = False
             MeetingTimer.Enabled = False
             Call SetEnable()
-            Call ShowMessage("ER018:オーバーフローが発生しました。賃率・出席者数を見直してください。", "オーバーフローエラー")
+            Call ShowMessage(ER018, "オーバーフローエラー")
 
         Catch ex As Exception
             startFlg = False
             MeetingTimer.Enabled = False
             Call SetEnable()
             Call WriteLog(ex)
-            Call ShowMessage("ER001:予期せぬエラーが発生しました。", "未定義エラー")
+            Call ShowMessage(ER001, "未定義エラー")
         End Try
     End Sub
 
@@ -171,7 +171,7 @@ Public Class Form1
             intAttendCost = CInt(data.Cost + attendCost * seconds)
             txtCost.Text = FormatNumber(intAttendCost, 0)
             If scheduledEndTime <= nowTime Then
-                Call ShowStatus("IR010:終了予定時刻を過ぎました。", txtStatus)
+                Call ShowStatus(IR010, txtStatus)
                 txtCost.ForeColor = Color.Red
             Else
                 Dim time As TimeSpan = scheduledEndTime - nowTime
@@ -183,7 +183,7 @@ Public Class Form1
                     m = 0
                     h = h + 1
                 End If
-                Dim msg As String = "IB013:終了予定時刻まで {0}時間{1}分です。".Replace("{0}", h).Replace("{1}", m)
+                Dim msg As String = IB013.Replace("{0}", h).Replace("{1}", m)
                 Call ShowStatus(msg, txtStatus)
             End If
         Catch ex1 As OverflowException
@@ -416,7 +416,7 @@ Public Class Form1
         Dim tanka(5) As Integer
 
         Try
-            Call ShowStatus("CK000:", txtStatus)
+            Call ShowStatus(CK000, txtStatus)
             Call SetTimeCombo(cmbHourStart, cmbMinStart, 5)
             Call SetTimeCombo(cmbHourEnd, cmbMinEnd, 5)
             Call FileCheck()

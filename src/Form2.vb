@@ -33,7 +33,7 @@ Public Class Form2
 
         Catch ex As Exception
             WriteLog(ex)
-            ShowMessage("ER001:予期せぬエラーが発生しました。", "未定義エラー")
+            ShowMessage(ER001, "未定義エラー")
         End Try
     End Sub
 
@@ -57,7 +57,7 @@ Public Class Form2
             ' The check runs before anything is copied, so Form1 keeps its old rates if any box is
             ' 0 or blank.
             If (ret = -1) Then
-                ShowMessage("WR007:賃率を設定してください。", "設定エラー")
+                ShowMessage(WR007, "設定エラー")
                 Exit Sub
             End If
 
@@ -71,14 +71,14 @@ Public Class Form2
             Me.Close()
 
         Catch ex As System.FormatException
-            ShowMessage("WR015:入力文字列の形式が正しくありません。", "設定エラー")
+            ShowMessage(WR015, "設定エラー")
 
         Catch ex As System.OverflowException
-            ShowMessage("ER017:オーバーフローが発生しました。賃率の値が大きすぎます。", "オーバーフローエラー")
+            ShowMessage(ER017, "オーバーフローエラー")
 
         Catch ex As Exception
             WriteLog(ex)
-            ShowMessage("ER001:予期せぬエラーが発生しました。", "未定義エラー")
+            ShowMessage(ER001, "未定義エラー")
         End Try
 
     End Sub
@@ -95,16 +95,16 @@ Public Class Form2
         Try
             ' 未設定フラグチェック
             If (Form1.data.SetFlg = 0) Then
-                ShowMessage("ER002:賃率ファイルが存在しないか、設定に誤りがあります。", "エラー")
+                ShowMessage(ER002, "エラー")
                 Exit Sub
             End If
             ' 再読込を行う
             ReloadData()
             ' ステータス表示
-            ShowStatus("IB011:賃率を保存データで再設定しました。", txtStatus)
+            ShowStatus(IB011, txtStatus)
         Catch ex As Exception
             WriteLog(ex)
-            ShowMessage("ER001:予期せぬエラーが発生しました。", "未定義エラー")
+            ShowMessage(ER001, "未定義エラー")
         End Try
     End Sub
 
@@ -120,22 +120,22 @@ Public Class Form2
         Try
             ' 未入力チェックを行う
             If (InputCheck() = -1) Then
-                ShowMessage("WR007:賃率を設定してください。", "設定エラー")
+                ShowMessage(WR007, "設定エラー")
                 Exit Sub
             End If
             ' 保存
             SaveData()
             ' ステータス表示
-            ShowStatus("IB012:賃率データを保存しました。", txtStatus)
+            ShowStatus(IB012, txtStatus)
         Catch ex As System.FormatException
-            ShowMessage("WR015:入力文字列の形式が正しくありません。", "設定エラー")
+            ShowMessage(WR015, "設定エラー")
 
         Catch ex As System.OverflowException
-            ShowMessage("ER017:オーバーフローが発生しました。賃率の値が大きすぎます。", "オーバーフローエラー")
+            ShowMessage(ER017, "オーバーフローエラー")
 
         Catch ex As Exception
             WriteLog(ex)
-            ShowMessage("ER001:予期せぬエラーが発生しました。", "未定義エラー")
+            ShowMessage(ER001, "未定義エラー")
         End Try
     End Sub
 
