@@ -2,7 +2,7 @@ Imports System.IO
 
 Public Class Form1
     Public data As MTData
-    Dim txtNum(5) As TextBox
+    Dim txtNum(POSITIONS) As TextBox
     Dim startFlg As Boolean = False
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -10,7 +10,7 @@ Public Class Form1
             data = New MTData
             SetNumberBoxToArray()
             DisplayInit()
-            MeetingTimer.Interval = 1000
+            MeetingTimer.Interval = INTERVAL_TIME
             MeetingTimer.Enabled = True
         Catch ex As Exception
             ' If loading fails, every input and the Stop button are disabled, leaving only the
@@ -25,23 +25,23 @@ Public Class Form1
         Try
             Dim retcd As Integer = InputCheck()
             If retcd < 0 Then
-                If retcd = -5 Then
+                If retcd = ERR_ENDTIME_PAST Then
                     Call ShowMessage(WR006, "設定エラー")
                     Exit Sub
                 End If
-                If retcd = -4 Then
+                If retcd = ERR_TIME_INCORRECT Then
                     Call ShowMessage(WR005, "設定エラー")
                     Exit Sub
                 End If
-                If retcd = -3 Then
+                If retcd = ERR_TIME_UNSET Then
                     Call ShowMessage(WR003, "設定エラー")
                     Exit Sub
                 End If
-                If retcd = -1 Then
+                If retcd = ERR_UNITCOST_UNSET Then
                     Call ShowMessage(WR007, "設定エラー")
                     Exit Sub
                 End If
-                If retcd = -2 Then
+                If retcd = ERR_ATTENDANCE_UNSET Then
                     Call ShowMessage(WR008, "設定エラー")
                     Exit Sub
                 End If
@@ -107,7 +107,7 @@ Public Class Form1
             If startFlg = False Then
                 Dim retcd As Integer = InputCheck()
                 If retcd < 0 Then
-                    If retcd = -4 Then
+                    If retcd = ERR_TIME_INCORRECT Then
                         Call ShowStatus(WR004, txtStatus)
                         Exit Sub
                     End If
@@ -262,7 +262,7 @@ Public Class Form1
 
             If cmbHourStart.Text = "" Or cmbMinStart.Text = "" Or cmbHourEnd.Text = "" Or cmbMinEnd.Text = "" Then
                 timeAllSet = False
-                Return -3
+                Return ERR_TIME_UNSET
             End If
 
             Dim nowTime As Date = Now
@@ -272,17 +272,17 @@ Public Class Form1
             ' Scheduled times always take today's date, so an end time earlier in the day than now
             ' fails here.
             If scheduledEndTime < nowTime Then
-                Return -5
+                Return ERR_ENDTIME_PAST
             End If
             If scheduledEndTime < scheduledStartTime Then
-                Return -4
+                Return ERR_TIME_INCORRECT
             End If
 
             If tankaAllSet = False Then
-                Return -1
+                Return ERR_UNITCOST_UNSET
             End If
             If totalAttend < 1 Then
-                Return -2
+                Return ERR_ATTENDANCE_UNSET
             End If
 
             Return totalAttend
@@ -293,7 +293,7 @@ Public Class Form1
 
     Public Function GetNumberOfAttends() As Integer()
         ' Six slots are allocated; only indices 0 to 4 are filled.
-        Dim num(5) As Integer
+        Dim num(POSITIONS) As Integer
 
         Try
             For i As Integer = 0 To 4
@@ -367,14 +367,14 @@ Public Class Form1
     End Sub
 
     Public Function ReadData() As Integer()
-        Dim tanka(5) As Integer
+        Dim tanka(POSITIONS) As Integer
 
         Try
             ' Rates are read only when FileCheck found the settings file. Otherwise an all-zero
             ' array is returned, which later fails InputCheck with -1.
             If data.SetFlg = -1 Then
                 Dim file As String
-                file = ".\mtdata\MeetingTimer.conf"
+                file = DIR & FILE_NAME
                 Dim sr As StreamReader = New StreamReader(file)
                 Dim str As String = sr.ReadToEnd
                 sr.Close()
@@ -397,10 +397,10 @@ Public Class Form1
         Dim file As String
 
         Try
-            file = ".\mtdata\MeetingTimer.conf"
+            file = DIR & FILE_NAME
             ' The path is relative to the working directory, not the executable's folder.
-            If System.IO.Directory.Exists(".\mtdata\") = False Then
-                System.IO.Directory.CreateDirectory(".\mtdata\")
+            If System.IO.Directory.Exists(DIR) = False Then
+                System.IO.Directory.CreateDirectory(DIR)
             End If
             If System.IO.File.Exists(file) = False Then
                 data.SetFlg = 0

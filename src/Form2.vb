@@ -12,7 +12,7 @@ Public Class Form2
     ''' Seven-by-five bounds give six slots, but only indexes 0 to 4 are filled, from the panel
     ''' boxes named txtJikanTanka_0 to txtJikanTanka_4.
     ''' </summary>
-    Private txtTanka(5) As TextBox                                              ' 賃率テキストボックス配列
+    Private txtTanka(POSITIONS) As TextBox                                      ' 賃率テキストボックス配列
 
     '*******************************************************************************
     '　機能：Form2_Load
@@ -49,14 +49,14 @@ Public Class Form2
         ' 前画面のインスタンスを生成
         Dim frm As Form1 = CType(Opener, Form1)
         Dim ret As Integer
-        Dim intJikanTanka(5) As Integer
+        Dim intJikanTanka(POSITIONS) As Integer
 
         Try
             ' 未入力チェックを行う
             ret = InputCheck()
             ' The check runs before anything is copied, so Form1 keeps its old rates if any box is
             ' 0 or blank.
-            If (ret = -1) Then
+            If (ret = ERR_UNITCOST_UNSET) Then
                 ShowMessage(WR007, "設定エラー")
                 Exit Sub
             End If
@@ -119,7 +119,7 @@ Public Class Form2
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Try
             ' 未入力チェックを行う
-            If (InputCheck() = -1) Then
+            If (InputCheck() = ERR_UNITCOST_UNSET) Then
                 ShowMessage(WR007, "設定エラー")
                 Exit Sub
             End If
@@ -194,7 +194,7 @@ Public Class Form2
             strTanka += ControlChars.CrLf
 
             ' ファイル保存
-            strFileName = ".\mtdata\MeetingTimer.conf"
+            strFileName = DIR & FILE_NAME
             ' The path is relative to the working directory. The mtdata folder must already exist,
             ' otherwise the error is logged and ER001 is shown. An existing file is overwritten.
             sr = New StreamWriter(strFileName)
@@ -225,11 +225,11 @@ Public Class Form2
                 ' A rate of 0 counts the same as a blank box, so a zero rate can never be saved or
                 ' handed back. The first such box returns -1, otherwise the result is 1.
                 If (intJikanTanka(i) = 0) Then
-                    Return -1
+                    Return ERR_UNITCOST_UNSET
                 End If
             Next
 
-            Return 1
+            Return ERR_NOTHING
         Catch ex As Exception
             Throw ex
         End Try
@@ -244,7 +244,7 @@ Public Class Form2
     '　備考：
     '*******************************************************************************
     Public Function GetJikanTanka() As Integer()
-        Dim intJikanTanka(5) As Integer
+        Dim intJikanTanka(POSITIONS) As Integer
         Try
             For i As Integer = 0 To 4
                 ' The leading "0" makes a blank box parse as 0 instead of failing: "" becomes "0"
