@@ -84,7 +84,7 @@ Public Class Form1
 
             Dim passedTime As TimeSpan = Now - data.StartTime
             ' Counts whole seconds only; the fraction of the current second is dropped.
-            Dim seconds As Integer = Integer.Parse(CStr(Math.Floor(passedTime.TotalSeconds)))
+            Dim seconds As Integer = CInt(Math.Floor(passedTime.TotalSeconds))
             ' Adds this segment to data.Cost, so repeated Start/Stop runs accumulate until Reset
             ' clears it.
             data.Cost = CInt(data.Cost + attendCost * seconds)
@@ -157,7 +157,6 @@ Public Class Form1
             If nowTime < data.StartTime Then
                 nowTime = nowTime.AddDays(1)
             End If
-            attendCost = 0.0
             For i As Integer = 0 To 4
                 ' Tanka holds hourly rates, so dividing by 3600 gives cost per second. For
                 ' example, a rate of 3600 with 2 attendees adds 2 per second.
@@ -165,7 +164,7 @@ Public Class Form1
             Next
 
             Dim passedTime As TimeSpan = nowTime - data.StartTime
-            Dim seconds As Integer = Integer.Parse(CStr(Math.Floor(passedTime.TotalSeconds)))
+            Dim seconds As Integer = CInt(Math.Floor(passedTime.TotalSeconds))
             ' Shows the total stored at earlier stops plus the running segment. data.Cost itself
             ' is only updated by btnStop.
             intAttendCost = CInt(data.Cost + attendCost * seconds)
@@ -186,8 +185,6 @@ Public Class Form1
                 Dim msg As String = IB013.Replace("{0}", h).Replace("{1}", m)
                 Call ShowStatus(msg, txtStatus)
             End If
-        Catch ex1 As OverflowException
-            Throw ex1
         Catch ex As Exception
             Throw ex
         End Try
@@ -249,7 +246,6 @@ Public Class Form1
             data.Num = GetNumberOfAttends()
             Dim totalAttend As Integer = 0
             Dim tankaAllSet As Boolean = True
-            Dim timeAllSet As Boolean = True
             ' On the first zero rate the loop exits, so totalAttend is partial, but -1 is then
             ' returned before it is used.
             For i As Integer = 0 To 4
@@ -261,7 +257,6 @@ Public Class Form1
             Next
 
             If cmbHourStart.Text = "" Or cmbMinStart.Text = "" Or cmbHourEnd.Text = "" Or cmbMinEnd.Text = "" Then
-                timeAllSet = False
                 Return ERR_TIME_UNSET
             End If
 
@@ -413,16 +408,13 @@ Public Class Form1
     End Sub
 
     Public Sub DisplayInit()
-        Dim tanka(5) As Integer
-
         Try
             Call ShowStatus(CK000, txtStatus)
             Call SetTimeCombo(cmbHourStart, cmbMinStart, 5)
             Call SetTimeCombo(cmbHourEnd, cmbMinEnd, 5)
             Call FileCheck()
             If data.SetFlg = -1 Then
-                tanka = ReadData()
-                data.Tanka = tanka
+                data.Tanka = ReadData()
             End If
             SetEnable()
         Catch ex As Exception
@@ -433,7 +425,7 @@ Public Class Form1
     Public Sub SetNumberBoxToArray()
         Dim btnNo As Integer
         Dim txtName As String
-        Dim splitName(2) As String
+        Dim splitName() As String
 
         Try
             For Each ctl As Control In pnlAttends.Controls

@@ -150,14 +150,14 @@ Public Class Form2
     Private Sub ReloadData()
         ' 前画面のインスタンスを生成
         Dim frm As Form1 = CType(Opener, Form1)
-        Dim intJikanTanka(5) As Integer
+        Dim intJikanTanka() As Integer
         Try
             ' 賃率読込
             intJikanTanka = frm.ReadData()
             ' 賃率再設定
             If (Not IsNothing(intJikanTanka)) Then
                 For i As Integer = 0 To 4
-                    txtTanka(i).Text = intJikanTanka(i).ToString().Trim() ' 賃率書込
+                    txtTanka(i).Text = intJikanTanka(i).ToString() ' 賃率書込
                 Next
             End If
         Catch ex As Exception
@@ -178,7 +178,7 @@ Public Class Form2
         Dim frm As Form1 = CType(Opener, Form1)
         Dim i As Integer
         Dim strTanka As String
-        Dim intJikanTanka(5) As Integer
+        Dim intJikanTanka() As Integer
         Dim strFileName As String
         Dim sr As StreamWriter
 
@@ -216,7 +216,7 @@ Public Class Form2
     '　備考：
     '*******************************************************************************
     Private Function InputCheck() As Integer
-        Dim intJikanTanka(5) As Integer
+        Dim intJikanTanka() As Integer
 
         Try
             intJikanTanka = GetJikanTanka()
@@ -271,7 +271,7 @@ Public Class Form2
     Public Sub DisplayInit()
         ' 前画面のインスタンスを生成
         Dim frm As Form1
-        Dim intJikanTanka(5) As Integer        ' 賃率
+        Dim intJikanTanka() As Integer         ' 賃率
 
         Try
             frm = CType(Opener, Form1)
@@ -297,7 +297,7 @@ Public Class Form2
     Public Sub SetTankaBoxToArray()
         Dim idx As Integer
         Dim tmp As String
-        Dim tmpary(2) As String
+        Dim tmpary() As String
 
         Try
             For Each ctl As Control In pnlTanka.Controls

@@ -65,7 +65,7 @@ Module Module1
 
     Public Sub ShowMessage(ByVal msgData As String, ByVal title As String)
         Dim errType As String
-        Dim msgInfo() As String = New String(2) {}
+        Dim msgInfo() As String
 
         msgInfo = GetMsgInfo(msgData)
         errType = GetErrType(msgInfo(IDX_MSGID))
@@ -87,7 +87,7 @@ Module Module1
 
     Public Sub ShowStatus(ByVal msgData As String, ByRef status As TextBox)
         Dim fcolor As String
-        Dim msgInfo() As String = New String(2) {}
+        Dim msgInfo() As String
 
         msgInfo = GetMsgInfo(msgData)
         fcolor = getColorCode(msgInfo(IDX_MSGID))
@@ -126,31 +126,19 @@ Module Module1
     End Sub
 
     Public Function GetMsgInfo(ByVal msgData As String) As String()
-        Dim msgInfo() As String = New String(2) {}
-
         ' A colon inside the text splits it further, and only the part before that colon is shown.
         ' "CK000:" yields empty text.
-        msgInfo = msgData.Split(New Char() {":"c})
-
-        Return msgInfo
+        Return msgData.Split(New Char() {":"c})
     End Function
 
     Public Function GetErrType(ByVal msgId As String) As String
-        Dim errType As String
-
         ' Needs a non-empty ID, because Substring throws on an empty string.
-        errType = msgId.Substring(0, 1)
-
-        Return errType
+        Return msgId.Substring(0, 1)
     End Function
 
     Public Function getColorCode(ByVal msgId As String) As String
-        Dim colorCd As String
-
         ' IDs must be at least two characters long.
-        colorCd = msgId.Substring(1, 1)
-
-        Return colorCd
+        Return msgId.Substring(1, 1)
     End Function
 
 End Module
