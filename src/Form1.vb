@@ -423,7 +423,7 @@ Public Class Form1
     End Sub
 
     Public Sub SetNumberBoxToArray()
-        Dim btnNo As Integer
+        Dim idx As Integer
         Dim txtName As String
         Dim splitName() As String
 
@@ -435,8 +435,8 @@ Public Class Form1
                     If splitName(0) = "txtNum" Then
                         ' The text after "_" in the control name is the array index, so txtNum_0
                         ' to txtNum_4 fill txtNum(0) to txtNum(4).
-                        btnNo = Integer.Parse(splitName(1))
-                        txtNum(btnNo) = ctl
+                        idx = Integer.Parse(splitName(1))
+                        txtNum(idx) = ctl
                     End If
                 End If
             Next

@@ -180,7 +180,7 @@ Public Class Form2
         Dim strTanka As String
         Dim intJikanTanka() As Integer
         Dim strFileName As String
-        Dim sr As StreamWriter
+        Dim sw As StreamWriter
 
         Try
             intJikanTanka = GetJikanTanka()
@@ -197,9 +197,9 @@ Public Class Form2
             strFileName = DIR & FILE_NAME
             ' The path is relative to the working directory. The mtdata folder must already exist,
             ' otherwise the error is logged and ER001 is shown. An existing file is overwritten.
-            sr = New StreamWriter(strFileName)
-            sr.WriteLine(strTanka)
-            sr.Close()
+            sw = New StreamWriter(strFileName)
+            sw.WriteLine(strTanka)
+            sw.Close()
             ' 設定完了
             frm.data.SetFlg = -1
         Catch ex As Exception
@@ -296,20 +296,20 @@ Public Class Form2
     '*******************************************************************************
     Public Sub SetTankaBoxToArray()
         Dim idx As Integer
-        Dim tmp As String
-        Dim tmpary() As String
+        Dim txtName As String
+        Dim splitName() As String
 
         Try
             For Each ctl As Control In pnlTanka.Controls
                 ' Only exact TextBox controls placed directly on pnlTanka are matched. Subclassed
                 ' boxes and nested controls are skipped.
                 If (ctl.GetType() Is GetType(TextBox)) Then
-                    tmp = ctl.Name
+                    txtName = ctl.Name
                     ' This relies on the name pattern txtJikanTanka_N, where N is 0 to 5. A
                     ' different suffix would throw during form load and show ER001.
-                    tmpary = tmp.Split("_"c)
-                    If (tmpary(0) = "txtJikanTanka") Then
-                        idx = Integer.Parse(tmpary(1))
+                    splitName = txtName.Split("_"c)
+                    If (splitName(0) = "txtJikanTanka") Then
+                        idx = Integer.Parse(splitName(1))
                         txtTanka(idx) = CType(ctl, TextBox)
                     End If
                 End If

@@ -90,7 +90,7 @@ Module Module1
         Dim msgInfo() As String
 
         msgInfo = GetMsgInfo(msgData)
-        fcolor = getColorCode(msgInfo(IDX_MSGID))
+        fcolor = GetColorCode(msgInfo(IDX_MSGID))
         ' The text is replaced even for an unknown colour code, and the previous colours then
         ' stay.
         status.Text = msgInfo(IDX_MSGTEXT)
@@ -136,7 +136,7 @@ Module Module1
         Return msgId.Substring(0, 1)
     End Function
 
-    Public Function getColorCode(ByVal msgId As String) As String
+    Public Function GetColorCode(ByVal msgId As String) As String
         ' IDs must be at least two characters long.
         Return msgId.Substring(1, 1)
     End Function
