@@ -9,8 +9,8 @@ Public Class Form2
     Public Opener As Form
 
     ''' <summary>
-    ''' Seven-by-five bounds give six slots, but only indexes 0 to 4 are filled, from the panel
-    ''' boxes named txtJikanTanka_0 to txtJikanTanka_4.
+    ''' An upper bound of POSITIONS gives six slots, but only indexes 0 to 4 are filled, from the
+    ''' panel boxes named txtJikanTanka_0 to txtJikanTanka_4.
     ''' </summary>
     Private txtTanka(POSITIONS) As TextBox                                      ' 賃率テキストボックス配列
 
